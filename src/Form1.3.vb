@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Declare Ansi Function DapiGetText Lib "vzdapi.dll" (ByVal Buffer As String, ByVal length As Integer, ByVal Timeout As Integer) As String
     Private Const WM_GETTEXT As Integer = &HD
 
     Private Sub btnGetGems_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnGetGems.MouseClick

@@ -2,8 +2,6 @@ Imports System.Media
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Declare Ansi Function DapiESP Lib "vzdapi.dll" (ByRef Avatar As String, ByRef txt As String, ByVal Timeout As Integer) As Boolean
-
     ''' <summary>
     ''' Scores row 5, which is guess pegs pic17 to pic20. Nothing happens unless all four pegs hold
     ''' an image.

@@ -549,4 +549,61 @@ Partial Public Class Form1
 
     End Sub
 
+    Sub GetyellowGem()
+
+        Dim ico As Drawing.Icon
+        ico = Drawing.Icon.FromHandle(My.Resources.yellowGemstoneTransparency.GetHicon)
+        Me.Cursor = New Cursor(ico.Handle)
+        chooseGem = "Yellow"
+
+    End Sub
+
+    Sub GetOrangeGem()
+
+        Dim ico As Drawing.Icon
+        ico = Drawing.Icon.FromHandle(My.Resources.orangeGemstoneTransparency.GetHicon)
+        Me.Cursor = New Cursor(ico.Handle)
+        chooseGem = "Orange"
+
+    End Sub
+
+    Sub GetBlueGem()
+
+        Dim ico As Drawing.Icon
+        ico = Drawing.Icon.FromHandle(My.Resources.blueGemstoneTransparency.GetHicon)
+        Me.Cursor = New Cursor(ico.Handle)
+        chooseGem = "Blue"
+
+    End Sub
+
+    Sub GetPinkGem()
+
+        Dim ico As Drawing.Icon
+        ico = Drawing.Icon.FromHandle(My.Resources.pinkGemstoneTransparency.GetHicon)
+        Me.Cursor = New Cursor(ico.Handle)
+        chooseGem = "Pink"
+
+    End Sub
+
+    Sub GetRedGem()
+
+        Dim ico As Drawing.Icon
+        ico = Drawing.Icon.FromHandle(My.Resources.redGemstoneTransparency.GetHicon)
+        Me.Cursor = New Cursor(ico.Handle)
+        chooseGem = "Red"
+
+    End Sub
+
+    ''' <summary>
+    ''' The host protocol's encoding of a Spin payload: its UTF-8 bytes in Base64, which holds no "|"
+    ''' and no line break, so it travels as one field of a chat line.
+    ''' </summary>
+    Private Function EncryptSpin(ByVal payload As String) As String
+        Return Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(payload))
+    End Function
+
+    Private Function DecryptSpin(ByVal spin As String) As String
+        Return System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(spin))
+    End Function
+
 End Class
