@@ -134,6 +134,53 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub ResetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToolStripMenuItem.Click
+        'Return the window to the state it has just after start: the board cells empty and disabled
+        For i = 1 To 32 Step 1
+            Dim pic As PictureBox = DirectCast(Controls.Find("pic" & Format(i, "00"), True)(0), PictureBox)
+            pic.Image = Nothing
+            pic.Enabled = False
+        Next
+        For i = 0 To 32 Step 1
+            boardGrid(i) = 6
+        Next
+        'Clear the peg results; only the first row's peg cover shows, disabled
+        For i = 1 To 8 Step 1
+            DirectCast(Controls.Find("pic00" & i, True)(0), PictureBox).Image = Nothing
+            Controls.Find("picPegCover" & i, True)(0).Visible = (i = 1)
+        Next
+        picPegCover1.Enabled = False
+        'Clear the solution gems and cover them
+        For i = 1 To 4 Step 1
+            DirectCast(Controls.Find("pic000" & i, True)(0), PictureBox).Image = Nothing
+        Next
+        picSolutionCover.Visible = True
+        lblRound.Text = "0"
+        lblPoints.Text = "0"
+        lblLevel.Text = "0"
+        RichTextBox2.Text = "Host"
+        'The felts show their own images again, disabled, with no gem picked
+        pic01Felt.Image = My.Resources.pic01FeltGreen
+        pic02Felt.Image = My.Resources.pic02FeltYellow
+        pic03Felt.Image = My.Resources.pic03FeltOrange
+        pic04Felt.Image = My.Resources.pic04FeltBlue
+        pic05Felt.Image = My.Resources.pic05FeltPink
+        pic06Felt.Image = My.Resources.pic06FeltRed
+        For i = 1 To 6 Step 1
+            Controls.Find("pic0" & i & "Felt", True)(0).Visible = True
+        Next
+        disabledFeltButton()
+        chooseGem = ""
+        Me.Cursor = Cursors.Arrow
+        'The round bookkeeping starts again
+        rowNumber = 1
+        My.Settings.StartRound = 0
+        btnGetGems.Enabled = False
+        ResetToolStripMenuItem.Enabled = False
+        btnRegister.Enabled = True
+        btnRegister.Select()
+    End Sub
+
 #End Region
 
 #Region "ContextMenu"

@@ -40,13 +40,14 @@ Partial Public Class Form1
                                           ) As String
 
 
-    Private Declare Function DapiSpeak Lib "vzdapi.dll" (ByVal txt As String, _
+    ' The texts are passed in only (LPStr): Mono fails to copy text such as "´" back.
+    Private Declare Function DapiSpeak Lib "vzdapi.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, _
                                                ByVal Timeout As Integer _
                                                ) As Boolean
 
 
-    Private Declare Function DapiESP Lib "vzdapi.dll" (ByVal Avatar As String, _
-                                         ByVal txt As String, ByVal Timeout As Integer _
+    Private Declare Function DapiESP Lib "vzdapi.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal Avatar As String, _
+                                         <MarshalAs(UnmanagedType.LPStr)> ByVal txt As String, ByVal Timeout As Integer _
                                          ) As Boolean
     Private Declare Function DapiIsButtonActive Lib "vzdapi.dll" (ByVal ButtonNumber As Short) As Boolean
     ''' <summary>

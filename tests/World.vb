@@ -87,8 +87,8 @@ Public MustInherit Class World
 
     ''' <summary>Registers with HOST and gets the board of round 1.</summary>
     Protected Sub StartRound(level As Integer, board As String, solution As String)
-        Chat("HOST: ** Welcome to the Game of Master Mind **", "HOST: ** Get Your Gems for Round 1 **", Spin(level, 0, 1, board, solution))
         StartForm()
+        Chat("HOST: ** Welcome to the Game of Master Mind **", "HOST: ** Get Your Gems for Round 1 **", Spin(level, 0, 1, board, solution))
         Click("btnRegister")
         Click("btnGetGems")
     End Sub
