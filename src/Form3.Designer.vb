@@ -2,20 +2,18 @@
 Partial Class Form3
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txtRules As System.Windows.Forms.TextBox
+    Friend WithEvents lblRules As System.Windows.Forms.Label
 
     Private Sub InitializeComponent()
-        Me.txtRules = New System.Windows.Forms.TextBox()
+        Me.lblRules = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
-        'txtRules
+        'lblRules
         '
-        Me.txtRules.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.txtRules.Multiline = True
-        Me.txtRules.Name = "txtRules"
-        Me.txtRules.ReadOnly = True
-        Me.txtRules.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtRules.Text = "The host hides a solution of four gems under the cover at the top of the board. " & _
+        Me.lblRules.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lblRules.Name = "lblRules"
+        Me.lblRules.Padding = New System.Windows.Forms.Padding(8)
+        Me.lblRules.Text = "The host hides a solution of four gems under the cover at the top of the board. " & _
             "Each gem is one of six colours: green, yellow, orange, blue, pink and red." & vbCrLf & vbCrLf & _
             "Press Register to join the host's game, then Get Gems each round to get your board. " & _
             "Level 1 offers the felts of two colours, each level one more, and level 5 all six." & vbCrLf & vbCrLf & _
@@ -28,7 +26,7 @@ Partial Class Form3
         'Form3
         '
         Me.ClientSize = New System.Drawing.Size(360, 300)
-        Me.Controls.Add(Me.txtRules)
+        Me.Controls.Add(Me.lblRules)
         Me.Name = "Form3"
         Me.Text = "How to Play Master Mind Card"
         Me.ResumeLayout(False)
