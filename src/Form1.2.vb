@@ -63,7 +63,7 @@ Partial Public Class Form1
                 ' 4 = pink
                 ' 5 = red
                 ' 6 = empty
-                boardGrid(i) = 6
+                boardGrid(i - 1) = 6
             Next
             'Disable the unusable buttons and pictureboxes
             picPegCover1.Enabled = False
@@ -390,7 +390,9 @@ Partial Public Class Form1
             ' slot per box is written.
             Dim imageActive As Integer = CheckImageChange(My.Resources.greenGemstone, pic.Name)
             pic.Image = My.Resources.greenGemstone
-            My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            If SoundToolStripMenuItem.Checked = True Then
+                My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            End If
             If imageActive > -1 Then
                 boardGrid(imageActive) = 0
             Else
@@ -399,7 +401,9 @@ Partial Public Class Form1
         ElseIf chooseGem = "Yellow" Then
             Dim imageActive As Integer = CheckImageChange(My.Resources.yellowGemstone, pic.Name)
             pic.Image = My.Resources.yellowGemstone
-            My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            If SoundToolStripMenuItem.Checked = True Then
+                My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            End If
             If imageActive > -1 Then
                 boardGrid(imageActive) = 1
             Else
@@ -408,7 +412,9 @@ Partial Public Class Form1
         ElseIf chooseGem = "Orange" Then
             Dim imageActive As Integer = CheckImageChange(My.Resources.orangeGemstone, pic.Name)
             pic.Image = My.Resources.orangeGemstone
-            My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            If SoundToolStripMenuItem.Checked = True Then
+                My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            End If
             If imageActive > -1 Then
                 boardGrid(imageActive) = 2
             Else
@@ -417,7 +423,9 @@ Partial Public Class Form1
         ElseIf chooseGem = "Blue" Then
             Dim imageActive As Integer = CheckImageChange(My.Resources.blueGemstone, pic.Name)
             pic.Image = My.Resources.blueGemstone
-            My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            If SoundToolStripMenuItem.Checked = True Then
+                My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            End If
             If imageActive > -1 Then
                 boardGrid(imageActive) = 3
             Else
@@ -426,7 +434,9 @@ Partial Public Class Form1
         ElseIf chooseGem = "Pink" Then
             Dim imageActive As Integer = CheckImageChange(My.Resources.pinkGemstone, pic.Name)
             pic.Image = My.Resources.pinkGemstone
-            My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            If SoundToolStripMenuItem.Checked = True Then
+                My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            End If
             If imageActive > -1 Then
                 boardGrid(imageActive) = 4
             Else
@@ -435,7 +445,9 @@ Partial Public Class Form1
         ElseIf chooseGem = "Red" Then
             Dim imageActive As Integer = CheckImageChange(My.Resources.redGemstone, pic.Name)
             pic.Image = My.Resources.redGemstone
-            My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            If SoundToolStripMenuItem.Checked = True Then
+                My.Computer.Audio.Play(Application.StartupPath & "\place down.wav")
+            End If
             If imageActive > -1 Then
                 boardGrid(imageActive) = 5
             Else

@@ -30,9 +30,12 @@ Partial Public Class Form1
             Dim pegTemp As PictureBox = Me.Controls.Find("pic0" & i, True)(0)
             Dim pegouttemp As PictureBox = Me.Controls.Find("pic000" & i, True)(0)
 
-            ' A single empty peg stops the check. The cover stays, no points are scored and
-            ' nothing is sent.
+            ' A single empty peg stops the check. The cover stays, no points are scored,
+            ' nothing is sent and the pegs before it can still be changed.
             If (pegTemp.Image Is Nothing) Then
+                For k As Integer = 1 To i - 1
+                    Me.Controls.Find("pic0" & k, True)(0).Enabled = True
+                Next
                 emptyPegFound = True
                 Exit For
             Else
@@ -216,6 +219,9 @@ Partial Public Class Form1
             Dim pegouttemp As PictureBox = Me.Controls.Find("pic000" & i - 4, True)(0)
 
             If (pegTemp.Image Is Nothing) Then
+                For k As Integer = 5 To i - 1
+                    Me.Controls.Find("pic0" & k, True)(0).Enabled = True
+                Next
                 emptyPegFound = True
                 Exit For
             Else

@@ -39,6 +39,9 @@ Partial Public Class Form1
                     pictureNum.Add(j)
                 End If
             Else
+                For k As Integer = 9 To j - 1
+                    Me.Controls.Find("pic" & Format(k, "00"), True)(0).Enabled = True
+                Next
                 empty = True
                 Exit For
             End If
@@ -227,6 +230,9 @@ Partial Public Class Form1
                     pictureNum.Add(j)
                 End If
             Else
+                For k As Integer = 13 To j - 1
+                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
+                Next
                 empty = True
                 Exit For
             End If

@@ -36,12 +36,16 @@ Partial Public Class Form1
 
                 End If
             Else
-                ' An empty slot stops the check, so a half-filled row is not scored.
+                ' An empty slot stops the check, so a half-filled row is not scored and the pegs
+                ' before it are enabled again.
+                For k As Integer = 17 To idxPic - 1
+                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
+                Next
                 missFlag = True
                 Exit For
             End If
 
-            ' Only pegs that were filled and reached before any empty slot get disabled.
+            ' Filled pegs are disabled here, until an empty slot further on enables them again.
             peg.Enabled = False
 
 
@@ -277,6 +281,9 @@ Partial Public Class Form1
                 End If
             Else
                 ' An empty slot stops the check, leaving the row unscored and its cover in place.
+                For k As Integer = 21 To idxPic - 1
+                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
+                Next
                 missFlag = True
                 Exit For
             End If

@@ -28,7 +28,10 @@ Partial Public Class Form1
                 End If
             Else
                 ' A blank slot means the row is unfinished, so nothing is scored. Slots before the
-                ' blank have already been disabled.
+                ' blank were disabled and are enabled again.
+                For k As Integer = 25 To position - 1
+                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
+                Next
                 PegFound = True
                 Exit For
             End If
@@ -230,6 +233,9 @@ Partial Public Class Form1
                     GreenPegs.Add(position)
                 End If
             Else
+                For k As Integer = 29 To position - 1
+                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
+                Next
                 PegFound = True
                 Exit For
 
@@ -475,7 +481,9 @@ Partial Public Class Form1
 
     Private Sub Pic01Felt_Click(sender As Object, e As EventArgs) Handles pic01Felt.Click
         GetgreenGem()
-        My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        If SoundToolStripMenuItem.Checked = True Then
+            My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        End If
         ' The first pick shows the plain felt image. Every later pick shows the glow image,
         ' because the image is no longer Nothing.
         If pic01Felt.Image Is Nothing Then
@@ -488,7 +496,9 @@ Partial Public Class Form1
 
     Private Sub Pic02Felt_Click(sender As Object, e As EventArgs) Handles pic02Felt.Click
         GetyellowGem()
-        My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        If SoundToolStripMenuItem.Checked = True Then
+            My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        End If
         If pic02Felt.Image Is Nothing Then
             pic02Felt.Image = My.Resources.pic02FeltYellow
         Else
@@ -499,7 +509,9 @@ Partial Public Class Form1
 
     Private Sub pic03Felt_Click(sender As Object, e As EventArgs) Handles pic03Felt.Click
         GetOrangeGem()
-        My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        If SoundToolStripMenuItem.Checked = True Then
+            My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        End If
         If pic03Felt.Image Is Nothing Then
             pic03Felt.Image = My.Resources.pic03FeltOrange
         Else
@@ -509,7 +521,9 @@ Partial Public Class Form1
 
     Private Sub pic04Felt_Click(sender As Object, e As EventArgs) Handles pic04Felt.Click
         GetBlueGem()
-        My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        If SoundToolStripMenuItem.Checked = True Then
+            My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        End If
         If pic04Felt.Image Is Nothing Then
             pic04Felt.Image = My.Resources.pic04FeltBlue
         Else
@@ -519,7 +533,9 @@ Partial Public Class Form1
 
     Private Sub pic05Felt_Click(sender As Object, e As EventArgs) Handles pic05Felt.Click
         GetPinkGem()
-        My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        If SoundToolStripMenuItem.Checked = True Then
+            My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        End If
         If pic05Felt.Image Is Nothing Then
             pic05Felt.Image = My.Resources.pic05FeltPink
         Else
@@ -529,7 +545,9 @@ Partial Public Class Form1
 
     Private Sub pic06Felt_Click(sender As Object, e As EventArgs) Handles pic06Felt.Click
         GetRedGem()
-        My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        If SoundToolStripMenuItem.Checked = True Then
+            My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
+        End If
         If pic06Felt.Image Is Nothing Then
             pic06Felt.Image = My.Resources.pic06FeltRed
         Else

@@ -89,6 +89,29 @@ Public Class PlayTests
         Next
     End Sub
 
+    ''' <summary>A sound that plays reads its file, which renews the file's access time from 2000.</summary>
+    <Fact>
+    Public Sub PickAndPlacePlayTheirSoundsOnlyWhenSoundIsOn()
+        Settings.SoundsOn = "No"
+        StartRound(1, "", "0110")
+        Dim sounds = {"pick up.wav", "place down.wav"}.Select(Function(f) Path.Combine(Application.StartupPath, f)).ToArray()
+        Dim played = Function() sounds.Select(Function(f) File.GetLastAccessTime(f).Year > 2000).ToArray()
+        For Each f In sounds
+            File.SetLastAccessTime(f, New Date(2000, 1, 1))
+        Next
+        For Each cell In {"pic01", "pic02"}
+            If cell = "pic02" Then Click("SoundToolStripMenuItem")
+            For i = 0 To 1
+                Click({"pic01Felt", cell}(i))
+                Dim deadline = Now.AddSeconds(1)
+                Do Until played()(i) OrElse Now > deadline
+                    Threading.Thread.Sleep(100)
+                Loop
+                Assert.Equal(cell = "pic02", played()(i))
+            Next
+        Next
+    End Sub
+
     <Fact>
     Public Sub PlacingAGemRecordsItAndASecondReplacesIt()
         StartRound(5, "", "0123")

@@ -14,6 +14,7 @@ Public Class StartTests
         For i = 1 To 32
             Assert.False(Part("pic" & Format(i, "00")).Enabled)
         Next
+        Assert.Equal(Enumerable.Repeat(6, 32), CType(Member("boardGrid"), Integer()).Take(32))
         Assert.True(Part("btnRegister").Enabled)
         Assert.Same(Part("btnRegister"), Form.ActiveControl)
         Assert.False(Part("btnGetGems").Enabled)

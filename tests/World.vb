@@ -1,8 +1,9 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs Form1 as a player does: the stand-in world client's chat file in VZDAPI_CHAT, the form
-''' shown, its controls clicked, and every dialog that opens answered and recorded.
+''' Runs Form1 as a player does, with Sound off: the stand-in world client's chat file in
+''' VZDAPI_CHAT, the form shown, its controls clicked, and every dialog that opens answered and
+''' recorded.
 ''' </summary>
 Public MustInherit Class World
     Implements IDisposable
@@ -17,6 +18,7 @@ Public MustInherit Class World
     Protected Sub New()
         Environment.SetEnvironmentVariable("VZDAPI_CHAT", ChatFile)
         Environment.SetEnvironmentVariable("VZDAPI_BUTTONS", "")
+        Settings.SoundsOn = "No"
         File.WriteAllText(ChatFile, "")
         DialogTimer.Start()
     End Sub
