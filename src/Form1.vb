@@ -1,4 +1,3 @@
-Imports System.Runtime.InteropServices
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
