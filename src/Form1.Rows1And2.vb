@@ -17,22 +17,22 @@ Partial Public Class Form1
         Dim rightPegs As Integer = 0
         Dim wrongPeg As Integer = 0
         Dim emptyPegFound As Boolean
-        Dim foundNullPegs As Integer
-        Dim correctRow As Integer
+        Dim sentRightPegs As Integer
+        Dim sentWrongPegs As Integer
         Dim listPegs As New ArrayList
         emptyPegFound = False
-        foundNullPegs = 0
-        correctRow = 0
+        sentRightPegs = 0
+        sentWrongPegs = 0
         ' This is reset on every reveal because the final branch reads this field, and a solve
         ' from another row must not carry over.
         solveFlag = False
         For i As Integer = 1 To 4
-            Dim pegTemp As PictureBox = Me.Controls.Find("pic0" & i, True)(0)
-            Dim pegouttemp As PictureBox = Me.Controls.Find("pic000" & i, True)(0)
+            Dim guessPeg As PictureBox = Me.Controls.Find("pic0" & i, True)(0)
+            Dim solutionPeg As PictureBox = Me.Controls.Find("pic000" & i, True)(0)
 
             ' A single empty peg stops the check. The cover stays, no points are scored,
             ' nothing is sent and the pegs before it can still be changed.
-            If (pegTemp.Image Is Nothing) Then
+            If (guessPeg.Image Is Nothing) Then
                 For k As Integer = 1 To i - 1
                     Me.Controls.Find("pic0" & k, True)(0).Enabled = True
                 Next
@@ -41,13 +41,13 @@ Partial Public Class Form1
             Else
                 ' pic0N is the guess peg and pic000N is the hidden solution peg at the same
                 ' position. Find(...)(0) throws if either one is missing.
-                If AreSameImage(pegTemp.Image, pegouttemp.Image) Then
+                If AreSameImage(guessPeg.Image, solutionPeg.Image) Then
                     rightPegs = rightPegs + 1
                 Else
                     listPegs.Add(i)
                 End If
             End If
-            pegTemp.Enabled = False
+            guessPeg.Enabled = False
         Next
         If emptyPegFound = False Then
             Me.picPegCover1.Visible = False
@@ -56,15 +56,15 @@ Partial Public Class Form1
             Dim usedList As New List(Of Integer)
 
             For j As Integer = 1 To listPegs.Count
-                Dim pegTemp As PictureBox = Me.Controls.Find("pic0" & listPegs(j - 1), True)(0)
+                Dim guessPeg As PictureBox = Me.Controls.Find("pic0" & listPegs(j - 1), True)(0)
                 For k As Integer = 1 To listPegs.Count
-                    Dim pegouttemp As PictureBox = Me.Controls.Find("pic000" & listPegs(k - 1), True)(0)
+                    Dim solutionPeg As PictureBox = Me.Controls.Find("pic000" & listPegs(k - 1), True)(0)
                     ' Counts misplaced pegs. Each guess peg that was not an exact match takes the
                     ' first unmatched solution peg of the same image that is not yet claimed. This
                     ' means one solution peg is never counted twice. For example, the guess red
                     ' red blue green against the solution red blue red yellow gives one exact and
                     ' two misplaced.
-                    If (AreSameImage(pegTemp.Image, pegouttemp.Image) AndAlso Not k = j AndAlso Not usedList.Contains(k - 1)) Then
+                    If (AreSameImage(guessPeg.Image, solutionPeg.Image) AndAlso Not k = j AndAlso Not usedList.Contains(k - 1)) Then
                         wrongPeg = wrongPeg + 1
                         usedList.Add(k - 1)
                         Exit For
@@ -80,61 +80,60 @@ Partial Public Class Form1
                     ' must hold a number. A text of 120 plus a product of 20 becomes 140.
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    ' foundNullPegs carries the exact count and correctRow carries the misplaced
-                    ' count into the host message.
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    ' sentRightPegs and sentWrongPegs carry the counts into the host message.
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 2 Then
                     Me.pic001.Image = My.Resources.oneRighttwoWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 3 Then
                     Me.pic001.Image = My.Resources.oneRightthreeWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 Else
                     Me.pic001.Image = My.Resources.oneRight
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
-                    foundNullPegs = rightPegs
+                    sentRightPegs = rightPegs
                 End If
             ElseIf rightPegs = 2 Then
                 If wrongPeg = 2 Then
                     Me.pic001.Image = My.Resources.twoRighttwoWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 1 Then
                     Me.pic001.Image = My.Resources.twoRightoneWront
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 Else
                     Me.pic001.Image = My.Resources.twoRight
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
-                    foundNullPegs = rightPegs
+                    sentRightPegs = rightPegs
                 End If
             ElseIf rightPegs = 3 Then
                 If wrongPeg = 1 Then
                     Me.pic001.Image = My.Resources.threeRightoneWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 Else
                     Me.pic001.Image = My.Resources.threeRight
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
-                    foundNullPegs = rightPegs
+                    sentRightPegs = rightPegs
                 End If
             ElseIf rightPegs = 4 Then
                 Me.pic001.Image = My.Resources.fourRight
                 Me.lblPoints.Text += (rightPegs * GoldPeg)
-                foundNullPegs = rightPegs
+                sentRightPegs = rightPegs
                 ' Called with the row number, and only on a full solve.
                 RowPoints(1)
                 solveFlag = True
@@ -144,19 +143,19 @@ Partial Public Class Form1
                 If wrongPeg = 1 Then
                     Me.pic001.Image = My.Resources.oneWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 2 Then
                     Me.pic001.Image = My.Resources.twoWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 3 Then
                     Me.pic001.Image = My.Resources.threeWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 4 Then
                     Me.pic001.Image = My.Resources.fourWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 End If
             End If
 
@@ -175,18 +174,18 @@ Partial Public Class Form1
                 ' Fields are joined by pipes in a fixed order and end with a trailing pipe, so no
                 ' label text may contain a pipe. The points field already includes this row's
                 ' score, because the label was updated above.
-                Dim toRP3pt As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & foundNullPegs & "|" & correctRow & "|" & solution & "|Y|" & Me.lastChar & "|"
+                Dim payload As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & sentRightPegs & "|" & sentWrongPegs & "|" & solution & "|Y|" & Me.lastChar & "|"
                 ' Concatenating with an empty string turns a Nothing text into an empty string.
                 Dim IdText As String = "" & Me.RichTextBox2.Text
-                Dim Message As String = "SpinSend|" & EncryptSpin(toRP3pt)
+                Dim Message As String = "SpinSend|" & EncryptSpin(payload)
                 Call DapiESP(IdText, Message, 5000)
                 ' The grid is cleared only after calculateBoardGrid has run for the message above.
                 ' ReDim without Preserve gives 33 zeroed elements.
                 ReDim boardGrid(32)
             Else
-                Dim toRP3pt As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & foundNullPegs & "|" & correctRow & "|" & solution & "|N|" & Me.lastChar & "|"
+                Dim payload As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & sentRightPegs & "|" & sentWrongPegs & "|" & solution & "|N|" & Me.lastChar & "|"
                 Dim IdText As String = "" & Me.RichTextBox2.Text
-                Dim Message As String = "SpinSend|" & EncryptSpin(toRP3pt)
+                Dim Message As String = "SpinSend|" & EncryptSpin(payload)
                 Call DapiESP(IdText, Message, 5000)
                 If (Me.SoundToolStripMenuItem.Checked) Then
                     My.Computer.Audio.Play(Application.StartupPath + "\results.wav")
@@ -205,27 +204,27 @@ Partial Public Class Form1
         Dim rightPegs As Integer = 0
         Dim wrongPeg As Integer = 0
         Dim emptyPegFound As Boolean
-        Dim foundNullPegs As Integer
-        Dim correctRow As Integer
+        Dim sentRightPegs As Integer
+        Dim sentWrongPegs As Integer
         Dim listPegs As New ArrayList
         emptyPegFound = False
-        foundNullPegs = 0
-        correctRow = 0
+        sentRightPegs = 0
+        sentWrongPegs = 0
         solveFlag = False
         For i As Integer = 5 To 8
-            Dim pegTemp As PictureBox = Me.Controls.Find("pic0" & i, True)(0)
+            Dim guessPeg As PictureBox = Me.Controls.Find("pic0" & i, True)(0)
             ' Concatenation binds looser than subtraction, so guess pegs pic05 to pic08 are
             ' compared with solution pegs pic0001 to pic0004.
-            Dim pegouttemp As PictureBox = Me.Controls.Find("pic000" & i - 4, True)(0)
+            Dim solutionPeg As PictureBox = Me.Controls.Find("pic000" & i - 4, True)(0)
 
-            If (pegTemp.Image Is Nothing) Then
+            If (guessPeg.Image Is Nothing) Then
                 For k As Integer = 5 To i - 1
                     Me.Controls.Find("pic0" & k, True)(0).Enabled = True
                 Next
                 emptyPegFound = True
                 Exit For
             Else
-                If AreSameImage(pegTemp.Image, pegouttemp.Image) Then
+                If AreSameImage(guessPeg.Image, solutionPeg.Image) Then
                     rightPegs = rightPegs + 1
                 Else
                     ' Stores the guess position, 5 to 8, which is why the solution lookup below
@@ -233,7 +232,7 @@ Partial Public Class Form1
                     listPegs.Add(i)
                 End If
             End If
-            pegTemp.Enabled = False
+            guessPeg.Enabled = False
         Next
         If emptyPegFound = False Then
             Me.picPegCover2.Visible = False
@@ -242,12 +241,12 @@ Partial Public Class Form1
             Dim usedList As New List(Of Integer)
 
             For j As Integer = 1 To listPegs.Count
-                Dim pegTemp As PictureBox = Me.Controls.Find("pic0" & listPegs(j - 1), True)(0)
+                Dim guessPeg As PictureBox = Me.Controls.Find("pic0" & listPegs(j - 1), True)(0)
                 For k As Integer = 1 To listPegs.Count
-                    Dim pegouttemp As PictureBox = Me.Controls.Find("pic000" & (listPegs(k - 1) - 4), True)(0)
+                    Dim solutionPeg As PictureBox = Me.Controls.Find("pic000" & (listPegs(k - 1) - 4), True)(0)
                     ' The same k - 1 - 4 key is used both to check and to record a claim, so each
                     ' solution peg in this row is still counted at most once.
-                    If (AreSameImage(pegTemp.Image, pegouttemp.Image) AndAlso Not k = j AndAlso Not usedList.Contains(k - 1 - 4)) Then
+                    If (AreSameImage(guessPeg.Image, solutionPeg.Image) AndAlso Not k = j AndAlso Not usedList.Contains(k - 1 - 4)) Then
                         wrongPeg = wrongPeg + 1
                         usedList.Add(k - 1 - 4)
                         Exit For
@@ -261,59 +260,59 @@ Partial Public Class Form1
                     Me.pic002.Image = My.Resources.oneRightoneWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 2 Then
                     Me.pic002.Image = My.Resources.oneRighttwoWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 3 Then
                     Me.pic002.Image = My.Resources.oneRightthreeWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 Else
                     Me.pic002.Image = My.Resources.oneRight
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
-                    foundNullPegs = rightPegs
+                    sentRightPegs = rightPegs
                 End If
             ElseIf rightPegs = 2 Then
                 If wrongPeg = 2 Then
                     Me.pic002.Image = My.Resources.twoRighttwoWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 1 Then
                     Me.pic002.Image = My.Resources.twoRightoneWront
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 Else
                     Me.pic002.Image = My.Resources.twoRight
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
-                    foundNullPegs = rightPegs
+                    sentRightPegs = rightPegs
                 End If
             ElseIf rightPegs = 3 Then
                 If wrongPeg = 1 Then
                     Me.pic002.Image = My.Resources.threeRightoneWrong
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    foundNullPegs = rightPegs
-                    correctRow = wrongPeg
+                    sentRightPegs = rightPegs
+                    sentWrongPegs = wrongPeg
                 Else
                     Me.pic002.Image = My.Resources.threeRight
                     Me.lblPoints.Text += (rightPegs * GoldPeg)
-                    foundNullPegs = rightPegs
+                    sentRightPegs = rightPegs
                 End If
             ElseIf rightPegs = 4 Then
                 Me.pic002.Image = My.Resources.fourRight
                 Me.lblPoints.Text += (rightPegs * GoldPeg)
-                foundNullPegs = rightPegs
+                sentRightPegs = rightPegs
                 RowPoints(2)
                 solveFlag = True
             End If
@@ -322,19 +321,19 @@ Partial Public Class Form1
                 If wrongPeg = 1 Then
                     Me.pic002.Image = My.Resources.oneWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 2 Then
                     Me.pic002.Image = My.Resources.twoWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 3 Then
                     Me.pic002.Image = My.Resources.threeWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 ElseIf wrongPeg = 4 Then
                     Me.pic002.Image = My.Resources.fourWrong
                     Me.lblPoints.Text += (wrongPeg * SilverPeg)
-                    correctRow = wrongPeg
+                    sentWrongPegs = wrongPeg
                 End If
             End If
 
@@ -347,15 +346,15 @@ Partial Public Class Form1
                 If (Me.SoundToolStripMenuItem.Checked) Then
                     My.Computer.Audio.Play(Application.StartupPath + "\level up.wav")
                 End If
-                Dim toRP3pt As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & foundNullPegs & "|" & correctRow & "|" & solution & "|Y|" & Me.lastChar & "|"
+                Dim payload As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & sentRightPegs & "|" & sentWrongPegs & "|" & solution & "|Y|" & Me.lastChar & "|"
                 Dim IdText As String = "" & Me.RichTextBox2.Text
-                Dim Message As String = "SpinSend|" & EncryptSpin(toRP3pt)
+                Dim Message As String = "SpinSend|" & EncryptSpin(payload)
                 Call DapiESP(IdText, Message, 5000)
                 ReDim boardGrid(32)
             Else
-                Dim toRP3pt As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & foundNullPegs & "|" & correctRow & "|" & solution & "|N|" & Me.lastChar & "|"
+                Dim payload As String = lblLevel.Text & "|" & lblPoints.Text & "|" & lblRound.Text & "|" & calculateBoardGrid() & "|" & sentRightPegs & "|" & sentWrongPegs & "|" & solution & "|N|" & Me.lastChar & "|"
                 Dim IdText As String = "" & Me.RichTextBox2.Text
-                Dim Message As String = "SpinSend|" & EncryptSpin(toRP3pt)
+                Dim Message As String = "SpinSend|" & EncryptSpin(payload)
                 Call DapiESP(IdText, Message, 5000)
                 If (Me.SoundToolStripMenuItem.Checked) Then
                     My.Computer.Audio.Play(Application.StartupPath + "\results.wav")

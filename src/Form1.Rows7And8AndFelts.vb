@@ -4,10 +4,10 @@ Partial Public Class Form1
     Private Sub picPegCover7_Click(sender As Object, e As EventArgs) Handles picPegCover7.Click
         Dim count As Integer = 0
         Dim SilverPegs As Integer = 0
-        Dim PegFound As Boolean
+        Dim EmptyFound As Boolean
         Dim goldPegs As Integer
-        Dim GreenPegs As New ArrayList
-        PegFound = False
+        Dim NotGoldPositions As New ArrayList
+        EmptyFound = False
         goldPegs = 0
         Dim silverPegs1 As Integer = 0
         ' solveFlag is a form field, so it is reset here before this row's result can set it.
@@ -19,12 +19,12 @@ Partial Public Class Form1
             Dim PictureBoxEntry As PictureBox = CType(Controls.Find("pic" & position, True)(0), PictureBox)
             ' Maps guess slots 25..28 onto solution boxes pic0001..pic0004. For example, position
             ' 26 gives "pic000" & 2 = "pic0002".
-            Dim PictureBoxRow1 As PictureBox = CType(Controls.Find("pic000" & position - 24, True)(0), PictureBox)
+            Dim PictureBoxSolution As PictureBox = CType(Controls.Find("pic000" & position - 24, True)(0), PictureBox)
             If PictureBoxEntry.Image IsNot Nothing Then
-                If AreSameImage(PictureBoxEntry.Image, PictureBoxRow1.Image) = True Then
+                If AreSameImage(PictureBoxEntry.Image, PictureBoxSolution.Image) = True Then
                     count += 1
                 Else
-                    GreenPegs.Add(position)
+                    NotGoldPositions.Add(position)
                 End If
             Else
                 ' A blank slot means the row is unfinished, so nothing is scored. Slots before the
@@ -32,7 +32,7 @@ Partial Public Class Form1
                 For k As Integer = 25 To position - 1
                     Me.Controls.Find("pic" & k, True)(0).Enabled = True
                 Next
-                PegFound = True
+                EmptyFound = True
                 Exit For
             End If
             ' Locks each filled slot in this row so the gem cannot be changed once the row is
@@ -40,22 +40,22 @@ Partial Public Class Form1
             PictureBoxEntry.Enabled = False
         Next
 
-        If PegFound = False Then
+        If EmptyFound = False Then
             picPegCover7.Visible = False
             ' Gem picking stays off once a row has been scored, until the next guess begins.
             disabledFeltButton()
             Dim usedPosition As New List(Of Integer)
             ' Silver pass: each misplaced guess is checked against the solution gems at the other
             ' misplaced slots.
-            For i As Integer = 1 To GreenPegs.Count
-                Dim PictureBoxEntry As PictureBox = CType(Controls.Find("pic" & GreenPegs(i - 1), True)(0), PictureBox)
-                For j As Integer = 1 To GreenPegs.Count
-                    Dim PictureBoxRow As PictureBox = CType(Controls.Find("pic000" & GreenPegs(j - 1) - 24, True)(0), PictureBox)
-                    If AreSameImage(PictureBoxEntry.Image, PictureBoxRow.Image) = True Then
+            For i As Integer = 1 To NotGoldPositions.Count
+                Dim PictureBoxEntry As PictureBox = CType(Controls.Find("pic" & NotGoldPositions(i - 1), True)(0), PictureBox)
+                For j As Integer = 1 To NotGoldPositions.Count
+                    Dim PictureBoxSolution As PictureBox = CType(Controls.Find("pic000" & NotGoldPositions(j - 1) - 24, True)(0), PictureBox)
+                    If AreSameImage(PictureBoxEntry.Image, PictureBoxSolution.Image) = True Then
 
                         ' Slots where the gem is in the right place were already counted as gold
-                        ' and are not in GreenPegs. This check also stops a slot from matching
-                        ' itself.
+                        ' and are not in NotGoldPositions. This check also stops a slot from
+                        ' matching itself.
                         If j <> i Then
 
                             ' The stored key is j - 1 - 24 rather than the board position, but it
@@ -214,10 +214,10 @@ Partial Public Class Form1
     Private Sub picPegCover8_Click(sender As Object, e As EventArgs) Handles picPegCover8.Click
         Dim count As Integer = 0
         Dim SilverPegs As Integer = 0
-        Dim PegFound As Boolean
+        Dim EmptyFound As Boolean
         Dim goldPegs As Integer
-        Dim GreenPegs As New ArrayList
-        PegFound = False
+        Dim NotGoldPositions As New ArrayList
+        EmptyFound = False
         goldPegs = 0
         Dim silverPegs1 As Integer = 0
         solveFlag = False
@@ -225,33 +225,33 @@ Partial Public Class Form1
         For position As Integer = 29 To 32
             Dim PictureBoxEntry As PictureBox = CType(Controls.Find("pic" & position, True)(0), PictureBox)
             ' Row 8 uses guess slots 29..32, so the offset is 28. For example, 31 maps to pic0003.
-            Dim PictureBoxRow1 As PictureBox = CType(Controls.Find("pic000" & position - 28, True)(0), PictureBox)
+            Dim PictureBoxSolution As PictureBox = CType(Controls.Find("pic000" & position - 28, True)(0), PictureBox)
             If PictureBoxEntry.Image IsNot Nothing Then
-                If AreSameImage(PictureBoxEntry.Image, PictureBoxRow1.Image) = True Then
+                If AreSameImage(PictureBoxEntry.Image, PictureBoxSolution.Image) = True Then
                     count += 1
                 Else
-                    GreenPegs.Add(position)
+                    NotGoldPositions.Add(position)
                 End If
             Else
                 For k As Integer = 29 To position - 1
                     Me.Controls.Find("pic" & k, True)(0).Enabled = True
                 Next
-                PegFound = True
+                EmptyFound = True
                 Exit For
 
             End If
             PictureBoxEntry.Enabled = False
         Next
 
-        If PegFound = False Then
+        If EmptyFound = False Then
             picPegCover8.Visible = False
             disabledFeltButton()
             Dim usedPosition As New List(Of Integer)
-            For i As Integer = 1 To GreenPegs.Count
-                Dim PictureBoxEntry As PictureBox = CType(Controls.Find("pic" & GreenPegs(i - 1), True)(0), PictureBox)
-                For j As Integer = 1 To GreenPegs.Count
-                    Dim PictureBoxRow As PictureBox = CType(Controls.Find("pic000" & GreenPegs(j - 1) - 28, True)(0), PictureBox)
-                    If AreSameImage(PictureBoxEntry.Image, PictureBoxRow.Image) = True Then
+            For i As Integer = 1 To NotGoldPositions.Count
+                Dim PictureBoxEntry As PictureBox = CType(Controls.Find("pic" & NotGoldPositions(i - 1), True)(0), PictureBox)
+                For j As Integer = 1 To NotGoldPositions.Count
+                    Dim PictureBoxSolution As PictureBox = CType(Controls.Find("pic000" & NotGoldPositions(j - 1) - 28, True)(0), PictureBox)
+                    If AreSameImage(PictureBoxEntry.Image, PictureBoxSolution.Image) = True Then
 
                         If j <> i Then
 
