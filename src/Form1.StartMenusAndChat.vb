@@ -308,10 +308,10 @@ Partial Public Class Form1
 
     End Function
 
-    Private Function RenameToVzones()
+    Private Sub RenameToVzones()
 
         Dim looper As Integer
-        Dim testropo As Integer
+        Dim hwnd As Integer
         Dim titlestring As String
         Dim ProcessRunningNow As Process
 
@@ -322,14 +322,13 @@ Partial Public Class Form1
         Dim windowPrefix As String = "worldsaway"
 
         For Each ProcessRunningNow In Process.GetProcesses()
-            ' > GetProcesses
-            titlestring = ProcessRunningNow.MainWindowTitle.ToString()
+            titlestring = ProcessRunningNow.MainWindowTitle
             ' Only titles longer than the prefix and starting with it (case-sensitive) are
             ' collected.
             If titlestring.Length > windowPrefix.Length Then
 
                 If Mid(titlestring, 1, windowPrefix.Length) = windowPrefix Then
-                    testropo = FindWindow(vbNullString, ProcessRunningNow.MainWindowTitle)
+                    hwnd = FindWindow(vbNullString, ProcessRunningNow.MainWindowTitle)
                     NamesToChange.Items.Add(ProcessRunningNow.MainWindowTitle)
 
                 End If
@@ -337,44 +336,43 @@ Partial Public Class Form1
         Next
 
         For looper = 0 To NamesToChange.Items.Count - 1
-            '> loop
             titlestring = NamesToChange.Items(looper).Text
-            testropo = FindWindow(vbNullString, titlestring)
+            hwnd = FindWindow(vbNullString, titlestring)
             ' Every window with this exact title is renamed. Once renamed, it no longer matches,
             ' so FindWindow moves to the next one or returns 0. Each handle is kept for the undo.
-            While testropo > 0
-                SetWindowText(testropo, "VZones " & titlestring.ToString)
-                NamesChanged.Items.Add(testropo)
-                testropo = FindWindow(vbNullString, titlestring)
+            While hwnd > 0
+                SetWindowText(hwnd, "VZones " & titlestring)
+                NamesChanged.Items.Add(hwnd)
+                hwnd = FindWindow(vbNullString, titlestring)
             End While
         Next
 
-    End Function
+    End Sub
 
-    Private Function UndoRenameVzones()
+    Private Sub UndoRenameVzones()
 
-        Dim TextSizeString As Long
+        Dim textLength As Long
         Dim loopi As Integer
-        Dim gottahwnd As Integer
-        Dim temphold As String
+        Dim hwnd As Integer
+        Dim windowTitle As String
 
         For loopi = 0 To NamesChanged.Items.Count - 1
             ' The handle was stored as item text and is converted back to a number here.
-            gottahwnd = NamesChanged.Items(loopi).Text
+            hwnd = NamesChanged.Items(loopi).Text
 
-            If gottahwnd > 0 Then
-                TextSizeString = SendMessageByNum(gottahwnd, WM_GETTEXTLENGTH, 0, 0)
+            If hwnd > 0 Then
+                textLength = SendMessageByNum(hwnd, WM_GETTEXTLENGTH, 0, 0)
                 ' WM_GETTEXTLENGTH excludes the terminating null, so one extra character is
                 ' allocated.
-                temphold = Space(TextSizeString + 1)
-                TextSizeString = SendMessageByString(gottahwnd, WM_GETTEXT, TextSizeString + 1, temphold)
+                windowTitle = Space(textLength + 1)
+                textLength = SendMessageByString(hwnd, WM_GETTEXT, textLength + 1, windowTitle)
                 ' Drops the first 7 characters, the "VZones " prefix, e.g. "VZones worldsaway x"
                 ' becomes "worldsaway x".
-                temphold = Mid(temphold, 8)
-                TextSizeString = SetWindowText(gottahwnd, (temphold))
+                windowTitle = Mid(windowTitle, 8)
+                textLength = SetWindowText(hwnd, windowTitle)
             End If
         Next
-    End Function
+    End Sub
 
 
     Private Sub pic_Click(ByVal sender As Object, ByVal e As EventArgs)
