@@ -29,11 +29,11 @@ Partial Public Class Form1
         For i As Integer = RichTextBox1.Lines.Length - 1 To 0 Step -1
             Dim line As String = RichTextBox1.Lines(i)
             If line.StartsWith(ESP) Then
-                Dim esp1Line As String() = line.Substring(ESP.Length).Split("|")
+                Dim spinFields As String() = line.Substring(ESP.Length).Split("|")
                 ' ESP is reused to hold the decrypted payload. Its "|" fields are read as 0 level,
                 ' 1 points, 2 round, 3 the 32-cell board, 6 the 4-gem solution and 8 lastChar, so
                 ' any payload with fewer than nine fields throws here.
-                ESP = DecryptSpin(esp1Line(0))
+                ESP = DecryptSpin(spinFields(0))
                 Dim gameBoard As String() = ESP.Split("|")
                 solution = gameBoard(6)
                 For x As Integer = 0 To 3
@@ -41,19 +41,19 @@ Partial Public Class Form1
                     ' Board and solution characters are digits, and subtracting 48 turns '0'..'5'
                     ' into the six gem colors, e.g. '3' is 51 - 48 = 3, blue. Any other digit
                     ' leaves the picture as it was.
-                    Dim gemstoneFromDapy As Integer = AscW(gameBoard(6).Chars(x)) - 48
+                    Dim solutionGem As Integer = AscW(gameBoard(6).Chars(x)) - 48
                     Dim questionGem As PictureBox = Me.Controls.Find("pic000" & x + 1, True)(0)
-                    If (gemstoneFromDapy = 0) Then
+                    If (solutionGem = 0) Then
                         questionGem.Image = My.Resources.greenGemstone
-                    ElseIf (gemstoneFromDapy = 1) Then
+                    ElseIf (solutionGem = 1) Then
                         questionGem.Image = My.Resources.yellowGemstone
-                    ElseIf (gemstoneFromDapy = 2) Then
+                    ElseIf (solutionGem = 2) Then
                         questionGem.Image = My.Resources.orangeGemstone
-                    ElseIf (gemstoneFromDapy = 3) Then
+                    ElseIf (solutionGem = 3) Then
                         questionGem.Image = My.Resources.blueGemstone
-                    ElseIf (gemstoneFromDapy = 4) Then
+                    ElseIf (solutionGem = 4) Then
                         questionGem.Image = My.Resources.pinkGemstone
-                    ElseIf (gemstoneFromDapy = 5) Then
+                    ElseIf (solutionGem = 5) Then
                         questionGem.Image = My.Resources.redGemstone
                     End If
                 Next
@@ -189,10 +189,10 @@ Partial Public Class Form1
         Dim gameOverFlag As Boolean = False
         Dim onesOnOff As Integer
         Dim twosOnOff As Integer
-        Dim whosecolor As ArrayList = New ArrayList
-        Dim countGames As Integer = 0
-        Dim firstGemTimes1To4 As Integer = 1
-        Dim colorCount4To7 As Integer = 0
+        Dim unmatchedCells As ArrayList = New ArrayList
+        Dim scoredRows As Integer = 0
+        Dim columnInRow As Integer = 1
+        Dim rowOffset As Integer = 0
         'This loops through the gems on the board, compares the color with the Question mark colors.
         'Also, sets the displays of pegs for the right and wrong gem pick relative to Question Mark colors
         For i As Integer = 0 To 31
@@ -210,13 +210,13 @@ Partial Public Class Form1
             End If
             ' The solution column is the cell number less the cells of earlier rows, e.g. cell 6
             ' with offset 4 gives pic0002, so each row is compared column by column.
-            Dim questionGem As PictureBox = Me.Controls.Find("pic000" & ((i + 1) - colorCount4To7), True)(0)
+            Dim questionGem As PictureBox = Me.Controls.Find("pic000" & ((i + 1) - rowOffset), True)(0)
             'Compare the question marks and compare with the gemstone colors.
             If Not (pic.Image Is Nothing) Then
                 If (AreSameImage(pic.Image, questionGem.Image) = True) Then
                     rightPegs = rightPegs + 1
                 Else
-                    whosecolor.Add(i + 1)
+                    unmatchedCells.Add(i + 1)
                 End If
             Else
                 gameOverFlag = True
@@ -227,44 +227,44 @@ Partial Public Class Form1
 
 
             'this sets the pic enabled for Pic00 numbers.
-            If firstGemTimes1To4 = 4 Then
-                countGames = countGames + 1
+            If columnInRow = 4 Then
+                scoredRows = scoredRows + 1
 
                 ' Completing row N reveals the peg area of that row by hiding picPegCover N.
-                Me.Controls.Find("picPegCover" & countGames, True)(0).Visible = False
+                Me.Controls.Find("picPegCover" & scoredRows, True)(0).Visible = False
 
 
-                firstGemTimes1To4 = 1
-                Dim towWrongArray As List(Of Integer) = New List(Of Integer)
+                columnInRow = 1
+                Dim usedPositions As List(Of Integer) = New List(Of Integer)
                 'This loops through for multiples  and determines wheter to show the correct peg colors for wrong gems.
-                For a As Integer = 1 To whosecolor.Count
-                    Dim questionGem2 As PictureBox = New PictureBox
-                    ' whosecolor holds one-based cell numbers, so the padded names end at 9 here
-                    ' rather than at the zero-based 8 used above.
-                    If (whosecolor(a - 1) <= 9) Then
-                        questionGem2 = Me.Controls.Find("pic0" & whosecolor(a - 1), True)(0)
+                For a As Integer = 1 To unmatchedCells.Count
+                    Dim guessGem As PictureBox = New PictureBox
+                    ' unmatchedCells holds one-based cell numbers, so the padded names end at 9
+                    ' here rather than at the zero-based 8 used above.
+                    If (unmatchedCells(a - 1) <= 9) Then
+                        guessGem = Me.Controls.Find("pic0" & unmatchedCells(a - 1), True)(0)
                     Else
-                        questionGem2 = Me.Controls.Find("pic" & whosecolor(a - 1), True)(0)
+                        guessGem = Me.Controls.Find("pic" & unmatchedCells(a - 1), True)(0)
                     End If
-                    For b As Integer = 1 To whosecolor.Count
-                        ' Subtracting colorCount4To7 maps a board cell to its solution column,
+                    For b As Integer = 1 To unmatchedCells.Count
+                        ' Subtracting rowOffset maps a board cell to its solution column,
                         ' e.g. cell 7 in row 2 gives 7 - 4 = 3, pic0003. This only holds because
                         ' the row offset is added after this loop, not before.
-                        Dim answerGem As PictureBox = Me.Controls.Find("pic000" & whosecolor(b - 1) - colorCount4To7, True)(0)
+                        Dim answerGem As PictureBox = Me.Controls.Find("pic000" & unmatchedCells(b - 1) - rowOffset, True)(0)
 
-                        ' Each solution position may give only one wrong peg. towWrongArray
+                        ' Each solution position may give only one wrong peg. usedPositions
                         ' records the used positions, so a guess of two reds against one red
                         ' elsewhere counts 1, not 2.
-                        If (AreSameImage(questionGem2.Image, answerGem.Image) = True) AndAlso (a <> b) AndAlso (Not towWrongArray.Contains(b - 1)) Then
+                        If (AreSameImage(guessGem.Image, answerGem.Image) = True) AndAlso (a <> b) AndAlso (Not usedPositions.Contains(b - 1)) Then
                             wrongPegs = wrongPegs + 1
-                            towWrongArray.Add(b - 1)
+                            usedPositions.Add(b - 1)
                             Exit For
                         End If
                     Next
 
                 Next
 
-                colorCount4To7 = colorCount4To7 + 4
+                rowOffset = rowOffset + 4
                 'Determines which PicPegCovers are assigned the image peg to each resulting gem stone correct or wrong
 
 
@@ -272,24 +272,24 @@ Partial Public Class Form1
                     If (wrongPegs = 1) Then
                         ' The peg result for row N goes in pic00N, pic001 to pic008, one picture
                         ' per row.
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.oneRightoneWrong
                         onesOnOff = rightPegs
                         twosOnOff = wrongPegs
                     ElseIf (wrongPegs = 2) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.oneRighttwoWrong
 
                         onesOnOff = rightPegs
                         twosOnOff = wrongPegs
                     ElseIf (wrongPegs = 3) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.oneRightthreeWrong
 
                         onesOnOff = rightPegs
                         twosOnOff = wrongPegs
                     Else
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.oneRight
 
                         onesOnOff = rightPegs
@@ -297,35 +297,35 @@ Partial Public Class Form1
 
                 ElseIf (rightPegs = 2) Then
                     If (wrongPegs = 2) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.twoRighttwoWrong
                         onesOnOff = rightPegs
                         twosOnOff = wrongPegs
                     ElseIf (wrongPegs = 1) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.twoRightoneWront
                         onesOnOff = rightPegs
                         twosOnOff = wrongPegs
                     Else
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.twoRight
                         onesOnOff = rightPegs
                     End If
                 ElseIf (rightPegs = 3) Then
                     If (wrongPegs = 1) Then
 
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.threeRightoneWrong
                         onesOnOff = rightPegs
                         twosOnOff = wrongPegs
                     Else
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.threeRight
                         onesOnOff = rightPegs
                     End If
 
                 ElseIf (rightPegs = 4) Then
-                    Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                    Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                     pegCover.Image = My.Resources.fourRight
                     onesOnOff = rightPegs
                     ' RowPoints is called only when all four gems of a row match the solution.
@@ -335,19 +335,19 @@ Partial Public Class Form1
 
                 If (rightPegs = 0) Then
                     If (wrongPegs = 1) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.oneWrong
                         twosOnOff = wrongPegs
                     ElseIf (wrongPegs = 2) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.twoWrong
                         twosOnOff = wrongPegs
                     ElseIf (wrongPegs = 3) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.threeWrong
                         twosOnOff = wrongPegs
                     ElseIf (wrongPegs = 4) Then
-                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                        Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                         pegCover.Image = My.Resources.fourWrong
                         twosOnOff = wrongPegs
                     End If
@@ -355,7 +355,7 @@ Partial Public Class Form1
 
 
                 If (rightPegs = 0 And wrongPegs = 0) Then
-                    Dim pegCover As PictureBox = Me.Controls.Find("pic00" & countGames, True)(0)
+                    Dim pegCover As PictureBox = Me.Controls.Find("pic00" & scoredRows, True)(0)
                     pegCover.Image = Nothing
                 End If
 
@@ -364,13 +364,13 @@ Partial Public Class Form1
                 ' itself.
                 rightPegs = 0
                 wrongPegs = 0
-                whosecolor = New ArrayList
+                unmatchedCells = New ArrayList
                 gameOverFlag = False
                 onesOnOff = 0
                 twosOnOff = 0
 
             Else
-                firstGemTimes1To4 = firstGemTimes1To4 + 1
+                columnInRow = columnInRow + 1
             End If
         Next
 
@@ -433,11 +433,11 @@ Partial Public Class Form1
         ' Later rows enable all four cells.
         If rowNumber = 1 Then
             For j As Integer = 1 To 4
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic0" & j, True)(0)
-                If Not answerPeg.Image Is Nothing Then
-                    answerPeg.Enabled = False
+                Dim cell As PictureBox = Me.Controls.Find("pic0" & j, True)(0)
+                If Not cell.Image Is Nothing Then
+                    cell.Enabled = False
                 Else
-                    answerPeg.Enabled = True
+                    cell.Enabled = True
                 End If
 
             Next
@@ -448,8 +448,8 @@ Partial Public Class Form1
 
 
             For j As Integer = 5 To 8
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic0" & j, True)(0)
-                answerPeg.Enabled = True
+                Dim cell As PictureBox = Me.Controls.Find("pic0" & j, True)(0)
+                cell.Enabled = True
 
             Next
             picPegCover2.Visible = True
@@ -460,15 +460,15 @@ Partial Public Class Form1
             For j As Integer = 9 To 12
 
 
-                Dim answerPeg As PictureBox
+                Dim cell As PictureBox
                 ' Row 3 spans the padded and unpadded names, pic09 then pic10 to pic12.
                 If j = 9 Then
-                    answerPeg = Me.Controls.Find("pic0" & j, True)(0)
+                    cell = Me.Controls.Find("pic0" & j, True)(0)
                 Else
-                    answerPeg = Me.Controls.Find("pic" & j, True)(0)
+                    cell = Me.Controls.Find("pic" & j, True)(0)
                 End If
 
-                answerPeg.Enabled = True
+                cell.Enabled = True
 
             Next
             picPegCover3.Visible = True
@@ -476,8 +476,8 @@ Partial Public Class Form1
         End If
         If rowNumber = 4 Then
             For j As Integer = 13 To 16
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic" & j, True)(0)
-                answerPeg.Enabled = True
+                Dim cell As PictureBox = Me.Controls.Find("pic" & j, True)(0)
+                cell.Enabled = True
 
             Next
             picPegCover4.Visible = True
@@ -485,32 +485,32 @@ Partial Public Class Form1
         End If
         If rowNumber = 5 Then
             For j As Integer = 17 To 20
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic" & j, True)(0)
-                answerPeg.Enabled = True
+                Dim cell As PictureBox = Me.Controls.Find("pic" & j, True)(0)
+                cell.Enabled = True
             Next
             picPegCover5.Visible = True
             picPegCover5.Enabled = True
         End If
         If rowNumber = 6 Then
             For j As Integer = 21 To 24
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic" & j, True)(0)
-                answerPeg.Enabled = True
+                Dim cell As PictureBox = Me.Controls.Find("pic" & j, True)(0)
+                cell.Enabled = True
             Next
             picPegCover6.Visible = True
             picPegCover6.Enabled = True
         End If
         If rowNumber = 7 Then
             For j As Integer = 25 To 28
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic" & j, True)(0)
-                answerPeg.Enabled = True
+                Dim cell As PictureBox = Me.Controls.Find("pic" & j, True)(0)
+                cell.Enabled = True
             Next
             picPegCover7.Visible = True
             picPegCover7.Enabled = True
         End If
         If rowNumber = 8 Then
             For j As Integer = 29 To 32
-                Dim answerPeg As PictureBox = Me.Controls.Find("pic" & j, True)(0)
-                answerPeg.Enabled = True
+                Dim cell As PictureBox = Me.Controls.Find("pic" & j, True)(0)
+                cell.Enabled = True
             Next
             picPegCover8.Visible = True
             picPegCover8.Enabled = True
