@@ -479,8 +479,8 @@ Partial Public Class Form1
         pic06Felt.Enabled = False
     End Sub
 
-    Private Sub Pic01Felt_Click(sender As Object, e As EventArgs) Handles pic01Felt.Click
-        GetgreenGem()
+    Private Sub pic01Felt_Click(sender As Object, e As EventArgs) Handles pic01Felt.Click
+        GetGreenGem()
         If SoundToolStripMenuItem.Checked = True Then
             My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
         End If
@@ -494,8 +494,8 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Pic02Felt_Click(sender As Object, e As EventArgs) Handles pic02Felt.Click
-        GetyellowGem()
+    Private Sub pic02Felt_Click(sender As Object, e As EventArgs) Handles pic02Felt.Click
+        GetYellowGem()
         If SoundToolStripMenuItem.Checked = True Then
             My.Computer.Audio.Play(Application.StartupPath & "\pick up.wav")
         End If
@@ -558,7 +558,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Turns the cursor into the green gem picture and records "Green" as the chosen gem.
     ''' </summary>
-    Sub GetgreenGem()
+    Sub GetGreenGem()
 
         Dim ico As Drawing.Icon
         ico = Drawing.Icon.FromHandle(My.Resources.greenGemstoneTransparency.GetHicon)
@@ -567,7 +567,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Sub GetyellowGem()
+    Sub GetYellowGem()
 
         Dim ico As Drawing.Icon
         ico = Drawing.Icon.FromHandle(My.Resources.yellowGemstoneTransparency.GetHicon)
