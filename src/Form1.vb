@@ -71,7 +71,7 @@ Partial Public Class Form1
     Dim SilverPeg As Integer = 250
     ''' <summary>
     ''' VB array bounds are upper bounds, so this array holds 33 slots, indexed 0 through 32.
-    ''' Indexes 1 to 32 can therefore be used without subtracting one.
+    ''' The board uses indexes 0 to 31, one for each cell, and index 32 is never read.
     ''' </summary>
     Dim boardGrid(32) As Integer
     Dim sol As String = ""
