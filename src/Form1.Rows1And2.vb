@@ -33,9 +33,6 @@ Partial Public Class Form1
             ' A single empty peg stops the check. The cover stays, no points are scored,
             ' nothing is sent and the pegs before it can still be changed.
             If (guessPeg.Image Is Nothing) Then
-                For k As Integer = 1 To i - 1
-                    Me.Controls.Find("pic0" & k, True)(0).Enabled = True
-                Next
                 emptyPegFound = True
                 Exit For
             Else
@@ -47,9 +44,11 @@ Partial Public Class Form1
                     listPegs.Add(i)
                 End If
             End If
-            guessPeg.Enabled = False
         Next
         If emptyPegFound = False Then
+            For k As Integer = 1 To 4
+                Me.Controls.Find("pic0" & k, True)(0).Enabled = False
+            Next
             Me.picPegCover1.Visible = False
             Call disabledFeltButton()
 
@@ -218,9 +217,6 @@ Partial Public Class Form1
             Dim solutionPeg As PictureBox = Me.Controls.Find("pic000" & i - 4, True)(0)
 
             If (guessPeg.Image Is Nothing) Then
-                For k As Integer = 5 To i - 1
-                    Me.Controls.Find("pic0" & k, True)(0).Enabled = True
-                Next
                 emptyPegFound = True
                 Exit For
             Else
@@ -232,9 +228,11 @@ Partial Public Class Form1
                     listPegs.Add(i)
                 End If
             End If
-            guessPeg.Enabled = False
         Next
         If emptyPegFound = False Then
+            For k As Integer = 5 To 8
+                Me.Controls.Find("pic0" & k, True)(0).Enabled = False
+            Next
             Me.picPegCover2.Visible = False
             Call disabledFeltButton()
 

@@ -38,15 +38,14 @@ Partial Public Class Form1
                     pictureNum.Add(j)
                 End If
             Else
-                For k As Integer = 9 To j - 1
-                    Me.Controls.Find("pic" & Format(k, "00"), True)(0).Enabled = True
-                Next
                 empty = True
                 Exit For
             End If
-            c.Enabled = False
         Next
         If Not empty Then
+            For k As Integer = 9 To 12
+                Me.Controls.Find("pic" & Format(k, "00"), True)(0).Enabled = False
+            Next
             picPegCover3.Visible = False
             disabledFeltButton()
             Dim wrongMatched As Generic.List(Of Integer) = New List(Of Integer)
@@ -229,15 +228,14 @@ Partial Public Class Form1
                     pictureNum.Add(j)
                 End If
             Else
-                For k As Integer = 13 To j - 1
-                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
-                Next
                 empty = True
                 Exit For
             End If
-            c.Enabled = False
         Next
         If Not empty Then
+            For k As Integer = 13 To 16
+                Me.Controls.Find("pic" & k, True)(0).Enabled = False
+            Next
             picPegCover4.Visible = False
             disabledFeltButton()
             Dim wrongMatched As Generic.List(Of Integer) = New List(Of Integer)

@@ -35,23 +35,19 @@ Partial Public Class Form1
 
                 End If
             Else
-                ' An empty slot stops the check, so a half-filled row is not scored and the pegs
-                ' before it are enabled again.
-                For k As Integer = 17 To idxPic - 1
-                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
-                Next
+                ' An empty slot stops the check, so a half-filled row is not scored and its pegs
+                ' stay changeable.
                 missFlag = True
                 Exit For
             End If
-
-            ' Filled pegs are disabled here, until an empty slot further on enables them again.
-            peg.Enabled = False
-
 
         Next
 
         ' The cover stays visible on a miss, so the row can be checked again once it is filled.
         If missFlag = False Then
+            For k As Integer = 17 To 20
+                Me.Controls.Find("pic" & k, True)(0).Enabled = False
+            Next
             picPegCover5.Visible = False
             Call disabledFeltButton()
 
@@ -280,18 +276,16 @@ Partial Public Class Form1
                 End If
             Else
                 ' An empty slot stops the check, leaving the row unscored and its cover in place.
-                For k As Integer = 21 To idxPic - 1
-                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
-                Next
                 missFlag = True
                 Exit For
             End If
 
-            peg.Enabled = False
-
         Next
 
         If missFlag = False Then
+            For k As Integer = 21 To 24
+                Me.Controls.Find("pic" & k, True)(0).Enabled = False
+            Next
             picPegCover6.Visible = False
             Call disabledFeltButton()
             Dim idxSilverPeg As New List(Of Integer)

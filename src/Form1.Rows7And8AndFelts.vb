@@ -27,20 +27,18 @@ Partial Public Class Form1
                     NotGoldPositions.Add(position)
                 End If
             Else
-                ' A blank slot means the row is unfinished, so nothing is scored. Slots before the
-                ' blank were disabled and are enabled again.
-                For k As Integer = 25 To position - 1
-                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
-                Next
+                ' A blank slot means the row is unfinished, so nothing is scored and its slots stay
+                ' changeable.
                 EmptyFound = True
                 Exit For
             End If
-            ' Locks each filled slot in this row so the gem cannot be changed once the row is
-            ' checked.
-            PictureBoxEntry.Enabled = False
         Next
 
         If EmptyFound = False Then
+            ' Locks each slot in this row so the gem cannot be changed once the row is checked.
+            For k As Integer = 25 To 28
+                Me.Controls.Find("pic" & k, True)(0).Enabled = False
+            Next
             picPegCover7.Visible = False
             ' Gem picking stays off once a row has been scored, until the next guess begins.
             disabledFeltButton()
@@ -233,17 +231,16 @@ Partial Public Class Form1
                     NotGoldPositions.Add(position)
                 End If
             Else
-                For k As Integer = 29 To position - 1
-                    Me.Controls.Find("pic" & k, True)(0).Enabled = True
-                Next
                 EmptyFound = True
                 Exit For
 
             End If
-            PictureBoxEntry.Enabled = False
         Next
 
         If EmptyFound = False Then
+            For k As Integer = 29 To 32
+                Me.Controls.Find("pic" & k, True)(0).Enabled = False
+            Next
             picPegCover8.Visible = False
             disabledFeltButton()
             Dim usedPosition As New List(Of Integer)

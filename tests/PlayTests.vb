@@ -138,6 +138,7 @@ Public Class PlayTests
             Assert.False(Part("picPegCover" & row).Visible)
             Assert.NotNull(Part("pic00" & row).Image)
             Assert.Equal("1000", Part("lblPoints").Text)
+            Assert.All(Enumerable.Range(row * 4 - 3, 4), Sub(i) Assert.False(Part("pic" & Format(i, "00")).Enabled))
             Assert.Equal({"5", "1000", "1", (played & "3505").PadRight(32, "6"c), "1", "2", "5301", "N", "A", ""}, LastSpinSend())
             Assert.True(Part("btnGetGems").Enabled)
             Form.Dispose()
@@ -158,14 +159,16 @@ Public Class PlayTests
         Next
     End Sub
 
+    ''' <summary>The host gives the first gem of row 1, which the player can't change.</summary>
     <Fact>
-    Public Sub ARowWithAnEmptyCellIsNotScored()
-        StartRound(1, "", "0110")
-        Place(1, "011")
+    Public Sub ARowWithAnEmptyCellIsNotScoredAndThePlayersGemsStayChangeable()
+        StartRound(1, "0", "0110")
+        Place(2, "11")
         Click("picPegCover1")
         Assert.True(Part("picPegCover1").Visible)
         Assert.Equal("0", Part("lblPoints").Text)
         Assert.DoesNotContain(ChatLines(), Function(l) l.Contains("SpinSend"))
+        Assert.Equal({False, True, True, True}, {1, 2, 3, 4}.Select(Function(i) CBool(Part("pic0" & i).Enabled)))
     End Sub
 
     <Fact>
